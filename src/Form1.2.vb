@@ -6,7 +6,7 @@ Imports ComponentFactory.Krypton.Toolkit
 Partial Public Class Form1
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 #Region "Close/ Load Events"
-    Private Sub RApplestart_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub RApplestart_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If My.Settings.bookset = True Then
             My.Settings.bookset = False
             My.Settings.Save()
@@ -73,7 +73,7 @@ Partial Public Class Form1
         End
     End Sub
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         If My.Computer.Network.IsAvailable() = True Then
             Timer30.Start()
             Try
@@ -382,6 +382,7 @@ Partial Public Class Form1
                 If TextBox1.Text = Nothing Then
                     If My.Settings.serialshow = "on" Then
                         My.Settings.Save()
+                        registerenter.Show()
                     End If
                     If My.Settings.serial = TextBox1.Text Then
                         My.Settings.serialshow = "off"
@@ -401,7 +402,7 @@ Partial Public Class Form1
                         Else
                             If My.Settings.serialshow = "on" Then
                                 My.Settings.Save()
-
+                                registerenter.Show()
                             Else
                                 My.Settings.serialshow = "off"
                                 My.Settings.Save()

@@ -8,8 +8,8 @@ Imports ComponentFactory.Krypton.Toolkit
 Partial Public Class Form1
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Private _imgHitArea As Point
-    Private _imageLocation As Point
+    Private _imgHitArea As Point = New Point(18, 2)
+    Private _imageLocation As Point = New Point(24, 4)
 
     Private Sub txturl_KeyUp(sender As Object, e As KeyEventArgs) Handles txturl.KeyUp
         If e.KeyCode = Keys.Enter Then
@@ -159,7 +159,7 @@ Partial Public Class Form1
         Me.Select()
     End Sub
 
-    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
 
         Try
 
@@ -461,7 +461,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub TabConrtol1_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub TabConrtol1_MouseClick(sender As Object, e As MouseEventArgs) Handles TabControl1.MouseClick
         Dim tc As System.Windows.Forms.TabControl
         tc = CType(sender, System.Windows.Forms.TabControl)
         Dim p As Point = e.Location
@@ -738,5 +738,164 @@ Partial Public Class Form1
         End If
     End Sub
 
+
+    ''' <summary>
+    ''' Joins the bookmark buttons that Form1_Load builds from favoritename.txt to newbookclick.
+    ''' </summary>
+    Private Sub createdbookclic()
+        For Each bookButton As ToolStripItem In ToolStrip3.Items
+            AddHandler bookButton.Click, AddressOf newbookclick
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The Tools menu shows Extensions checked while the Extension Manager is installed.
+    ''' </summary>
+    Private Sub checkextensions()
+        If IO.File.Exists("C:\Red Apple\bin\Release\Extensions\Manager\bin\Release\Extension Manager.exe") Then
+            ExtensionsToolStripMenuItem.Checked = True
+        Else
+            ExtensionsToolStripMenuItem.Checked = False
+        End If
+    End Sub
+
+    ' The workers touch no control on their own thread: each one hands its navigation to the UI
+    ' thread through Invoke.
+    Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Me.Invoke(New MethodInvoker(Sub() DirectCast(Me.TabControl1.SelectedTab.Tag, BrowserEngine).Navigate(My.Settings.homepage)))
+    End Sub
+
+    Private Sub BackgroundWorker2_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker2.DoWork
+        Me.Invoke(New MethodInvoker(Sub() DirectCast(Me.TabControl1.SelectedTab.Tag, BrowserEngine).GoBack()))
+    End Sub
+
+    Private Sub BackgroundWorker3_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker3.DoWork
+        Me.Invoke(New MethodInvoker(Sub() DirectCast(Me.TabControl1.SelectedTab.Tag, BrowserEngine).Refresh()))
+    End Sub
+
+    Private Sub BackgroundWorker4_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker4.DoWork
+        Me.Invoke(New MethodInvoker(Sub() DirectCast(Me.TabControl1.SelectedTab.Tag, BrowserEngine).GoForward()))
+    End Sub
+
+    Private Sub BackgroundWorker5_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker5.DoWork
+        Me.Invoke(New MethodInvoker(Sub() DirectCast(Me.TabControl1.SelectedTab.Tag, BrowserEngine).Navigate(txturl.Text)))
+    End Sub
+
+    Private Sub ADBlockerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ADBlockerToolStripMenuItem.Click
+        ' The list that sets this item's check mark tells whether AD-Blocker is installed.
+        If IO.File.Exists("C:\Red Apple\bin\Release\Logs\ADB.txt") Then
+            adblocker.Show()
+        Else
+            addadblcoker.Show()
+        End If
+    End Sub
+
+    Private Sub AddManualToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AddManualToolStripMenuItem.Click
+        addfav.Show()
+    End Sub
+
+    Private Sub ExtensionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExtensionsToolStripMenuItem.Click
+        Extensions.Show()
+    End Sub
+
+    Private Sub OpenHistoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenHistoryToolStripMenuItem.Click
+        history.Visible = True
+    End Sub
+
+    Private Sub DeveloperConsoleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeveloperConsoleToolStripMenuItem.Click
+        btnHTMLview.PerformClick()
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        SplitContainer1.Panel1Collapsed = True
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        SplitContainer2.Panel2Collapsed = True
+    End Sub
+
+    Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click
+        openintab("PDF files (*.pdf)|*.pdf")
+    End Sub
+
+    Private Sub MediaFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MediaFileToolStripMenuItem.Click
+        openintab("Media files (*.mp3;*.mp4;*.wav;*.wmv;*.avi)|*.mp3;*.mp4;*.wav;*.wmv;*.avi|All Files (*.*)|*.*")
+    End Sub
+
+    ''' <summary>
+    ''' Opens the file chosen in an OpenFileDialog in a new tab.
+    ''' </summary>
+    Private Sub openintab(ByVal filter As String)
+        Dim OpenFileDialog1 As New OpenFileDialog
+        OpenFileDialog1.Filter = filter
+        If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            addtabhis(Me.TabControl1, OpenFileDialog1.FileName)
+        End If
+    End Sub
+
+    Private Sub NetworkToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NetworkToolStripMenuItem.Click
+        Process.Start("C:\Red Apple\bin\Release\Logs\Network +\bin\Release\Network +.exe")
+    End Sub
+
+    Private Sub ZoomToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ZoomToolStripMenuItem.Click
+        Dim level As String = InputBox("Enter the zoom level in percent.", "Zoom", zoomlevel.ToString())
+        If IsNumeric(level) Then
+            zoomlevel = CInt(level)
+            setzoom()
+        End If
+    End Sub
+
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+        zoomlevel += 10
+        setzoom()
+    End Sub
+
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
+        zoomlevel -= 10
+        setzoom()
+    End Sub
+
+    ''' <summary>
+    ''' Applies the zoom level to the current page as its body's zoom style.
+    ''' </summary>
+    Private Sub setzoom()
+        Dim currentBrowser As BrowserEngine = DirectCast(Me.TabControl1.SelectedTab.Tag, BrowserEngine)
+        currentBrowser.Document.Body.Style = "zoom: " & zoomlevel & "%"
+    End Sub
+
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
+        KryptonMessageBox.Show("Red Apple is connected to " & txturl.Text & " over a secure https connection.", "Secure Connection", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub PropertiesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PropertiesToolStripMenuItem.Click
+        CType(Me.TabControl1.SelectedTab.Controls.Item(0), WebBrowser).ShowPropertiesDialog()
+    End Sub
+
+    Private Sub DonateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DonateToolStripMenuItem.Click
+        Dim currentBrowser As BrowserEngine = DirectCast(Me.TabControl1.SelectedTab.Tag, BrowserEngine)
+        currentBrowser.Navigate("http://studio.example/redapple-donate")
+    End Sub
+
+    Private Sub NotifyIcon1_DoubleClick(sender As Object, e As EventArgs) Handles NotifyIcon1.DoubleClick
+        Me.Show()
+        Me.Activate()
+    End Sub
+
+    ''' <summary>
+    ''' The status strip follows the current tab: its status text, and the progress bar runs while
+    ''' it is busy.
+    ''' </summary>
+    Private Sub Timer30_Tick(sender As Object, e As EventArgs) Handles Timer30.Tick
+        Try
+            Dim currentBrowser As BrowserEngine = DirectCast(Me.TabControl1.SelectedTab.Tag, BrowserEngine)
+            ToolStripLabel5.Text = currentBrowser.StatusText
+            If currentBrowser.IsBusy Then
+                ToolStripProgressBar1.Style = ProgressBarStyle.Marquee
+            Else
+                ToolStripProgressBar1.Style = ProgressBarStyle.Blocks
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
 
 End Class

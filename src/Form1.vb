@@ -75,6 +75,17 @@ Partial Public Class Form1
     Friend WithEvents BackgroundWorker4 As System.ComponentModel.BackgroundWorker
     Friend WithEvents BackgroundWorker5 As System.ComponentModel.BackgroundWorker
 
+    ''' <summary>
+    ''' Internet Explorer's FEATURE_BROWSER_EMULATION key under HKEY_CURRENT_USER, where Form1_Load
+    ''' sets the browser version that the program's pages render with.
+    ''' </summary>
+    Private Const BrowserKeyPath As String = "\Software\Microsoft\Internet Explorer\Main\FeatureControl\FEATURE_BROWSER_EMULATION"
+    Private FAV As Integer
+    ''' <summary>
+    ''' The zoom level of the current page in percent.
+    ''' </summary>
+    Private zoomlevel As Integer = 100
+
 #Region "Cross Thread Access"
 
     ''' <summary>

@@ -1,0 +1,3 @@
+Public Class CheckUpdate
+
+End Class

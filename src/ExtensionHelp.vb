@@ -1,0 +1,3 @@
+Public Class ExtensionHelp
+
+End Class

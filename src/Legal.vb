@@ -1,0 +1,3 @@
+Public Class Legal
+
+End Class

@@ -1,0 +1,3 @@
+Public Class PluginsRA
+
+End Class

@@ -1,0 +1,3 @@
+Public Class alreadyinstalled
+
+End Class

@@ -1,0 +1,3 @@
+Public Class booksetform
+
+End Class

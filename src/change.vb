@@ -1,0 +1,3 @@
+Public Class change
+
+End Class

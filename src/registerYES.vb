@@ -1,0 +1,3 @@
+Public Class registerYES
+
+End Class

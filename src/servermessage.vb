@@ -1,0 +1,3 @@
+Public Class servermessage
+
+End Class

@@ -1,0 +1,3 @@
+Public Class splash
+
+End Class

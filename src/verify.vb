@@ -1,0 +1,3 @@
+Public Class verify
+
+End Class
