@@ -516,9 +516,9 @@ Partial Public Class Form1
     Private Sub EnablePrivateBrowsingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EnablePrivateBrowsingToolStripMenuItem.Click
         Options1.sethistory(1)
         ListBox2.Items.Clear()
-        ' PerformClick runs the history form's own delete-all handler, so the history is cleared
-        ' there as well.
-        history.btndeleteall.PerformClick() '' So when quit it will be nearly impossible to get your past history
+        ' The history window's list is cleared as well (it is hidden, and PerformClick does nothing
+        ' on a hidden button), so closing saves none of it.
+        history.Lsthistory.Items.Clear() '' So when quit it will be nearly impossible to get your past history
         KryptonMessageBox.Show("Your History was successfully deleted." & vbCrLf & "You are now browsing in private mode," & vbCrLf & "no histoy will be stored." & vbCrLf & vbCrLf & "To disable private browsing, close Red Apple!", "Private Browsing Enabled", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         ' The item is disabled so private mode cannot be entered twice. It stays on until the
         ' program closes.

@@ -592,7 +592,6 @@ Partial Class Form1
         '
         Me.txturl.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.Suggest
         Me.txturl.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.CustomSource
-        Me.txturl.AutoSize = False
         Me.txturl.Name = "txturl"
         Me.txturl.Size = New System.Drawing.Size(400, 25)
         '
@@ -604,7 +603,6 @@ Partial Class Form1
         '
         'txtengine
         '
-        Me.txtengine.AutoSize = False
         Me.txtengine.Name = "txtengine"
         Me.txtengine.Size = New System.Drawing.Size(150, 25)
         '

@@ -1,3 +1,5 @@
+Imports System.IO
+
 Public Class StartTests
 
     <Fact>
@@ -11,6 +13,57 @@ Public Class StartTests
                WaitForPage(main, "http://fenterio.wix.com/redapple")
                Assert.Equal("http://fenterio.wix.com/redapple#!starting-page/cnmj", main.txturl.Text)
                Assert.Equal("Red Apple Start Page", main.TabControl1.SelectedTab.Text)
+               ' A first start shows the tips window and asks for bookmarks.
+               Assert.True(Forms.message.Visible)
+               Assert.True(Forms.booksetform.Visible)
+               Assert.False(main.ToolStrip3.Visible)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoadsWhatTheUserSavedAndAppliesTheStyle()
+        UI(Sub()
+               Dim main = Start(Sub()
+                                    File.WriteAllLines("C:\Red Apple\history.txt", {"http://studio.example/redapple"})
+                                    File.WriteAllLines("C:\Red Apple\favoriteurl.txt", {"http://studio.example/redapple-donate"})
+                                    File.WriteAllLines("C:\Red Apple\favoritename.txt", {"Donate"})
+                                    File.WriteAllText("C:\Red Apple\bin\Release\Logs\RAreg.REGISTER", "")
+                                    Settings.favoritesite.Add("http://studio.example/redapple-extensions")
+                                    Settings.stylesetting = "black"
+                                    Settings.onoff = "Off"
+                                End Sub)
+               Assert.Contains("http://studio.example/redapple", Forms.history.Lsthistory.Items.Cast(Of String)())
+               Assert.Contains("http://studio.example/redapple", main.ListBox2.Items.Cast(Of String)())
+               Assert.Equal({"http://studio.example/redapple-extensions"}, main.ListBox1.Items.Cast(Of String)())
+               Assert.Equal("Donate", main.ToolStrip3.Items(0).Text)
+               Assert.True(main.ToolStrip3.Visible)
+               Assert.False(Forms.booksetform.Visible)
+               Assert.False(Forms.message.Visible)
+               ' An empty registration file means no serial: the program asks for one.
+               Assert.True(Forms.registerenter.Visible)
+               Dim manager = CType(GetType(Red_Apple.Form1).GetProperty("KryptonManager", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(main), ComponentFactory.Krypton.Toolkit.KryptonManager)
+               Assert.Equal(ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Black, manager.GlobalPaletteMode)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MenusFollowWhatIsInstalled()
+        UI(Sub()
+               Dim main = Start(Sub()
+                                    Directory.CreateDirectory("C:\Red Apple\bin\Release\Logs")
+                                    File.WriteAllText("C:\Red Apple\bin\Release\Logs\ADB.txt", "ads.example")
+                                    File.WriteAllText("C:\Red Apple\bin\Release\Extensions\Manager\bin\Release\Extension Manager.exe", "")
+                                    File.WriteAllText("C:\Red Apple\bin\Release\Logs\Network +\bin\Release\Network +.exe", "")
+                                End Sub)
+               Assert.True(main.ADBlockerToolStripMenuItem.Checked)
+               Assert.True(main.ExtensionsToolStripMenuItem.Checked)
+               Assert.True(main.NetworkToolStripMenuItem.Available)
+           End Sub)
+        UI(Sub()
+               Dim main = Start()
+               Assert.False(main.ADBlockerToolStripMenuItem.Checked)
+               Assert.False(main.ExtensionsToolStripMenuItem.Checked)
+               Assert.False(main.NetworkToolStripMenuItem.Available)
            End Sub)
     End Sub
 
