@@ -376,6 +376,7 @@ Partial Public Class Form1
                 Dim Readregisterfile As New IO.StreamReader("C:\Red Apple\bin\Release\Logs\RAreg.REGISTER")
                 Dim OutStr As String
                 OutStr = Readregisterfile.ReadToEnd
+                Readregisterfile.Close()
                 TextBox1.Text = OutStr
                 My.Settings.serial = OutStr
                 My.Settings.Save()

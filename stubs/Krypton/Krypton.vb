@@ -65,6 +65,15 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Set
         End Property
 
+        ''' <summary>
+        ''' Closes the form even while it is disabled, as on Windows (Mono ignores the close of a
+        ''' disabled form).
+        ''' </summary>
+        Public Shadows Sub Close()
+            Enabled = True
+            MyBase.Close()
+        End Sub
+
         Protected Overrides ReadOnly Property CreateParams As CreateParams
             Get
                 Dim params As CreateParams = MyBase.CreateParams

@@ -23,6 +23,8 @@ Friend Module Program
         Environment.SetEnvironmentVariable("MONO_BROWSER_ENGINE", "webkit")
         Server.Start(0)
         WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & Server.Port)
+        ' As the program's app.config sets it (the test host reads its own configuration).
+        ServicePointManager.DefaultConnectionLimit = 100
         Dim ready As New ManualResetEvent(False)
         Dim ui As New Thread(Sub()
                                  AddHandler Application.ThreadException, Sub(sender, e) failures.Add(e.Exception)
@@ -68,7 +70,10 @@ Friend Module Program
                              finished.Set()
                          End Try
                      End Sub, Nothing)
-        If Not finished.WaitOne(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The UI thread is still busy: a dialog that nobody answers?")
+        If Not finished.WaitOne(TimeSpan.FromMinutes(2)) Then
+            Dim dialogs = Application.OpenForms.Cast(Of Form)().Where(Function(form) form.Modal).Select(Function(form) DialogText(form))
+            Throw New TimeoutException("The UI thread is still busy, in these dialogs: " & String.Join(" | ", dialogs))
+        End If
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -173,6 +178,14 @@ Friend Module Program
 
     Sub PressEnter(box As ToolStripTextBox)
         Raise(box, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a tile in the middle of where its tile control laid it out, as the user's mouse does.
+    ''' </summary>
+    Sub ClickTile(tiles As DevExpress.XtraEditors.TileControl, tile As DevExpress.XtraEditors.TileItem)
+        Dim bounds = CType(tile.GetType().GetProperty("Bounds", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tile), Rectangle)
+        Raise(tiles, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, bounds.X + bounds.Width \ 2, bounds.Y + bounds.Height \ 2, 0))
     End Sub
 
     ''' <summary>

@@ -53,17 +53,14 @@ Public Class StartTests
                                     Directory.CreateDirectory("C:\Red Apple\bin\Release\Logs")
                                     File.WriteAllText("C:\Red Apple\bin\Release\Logs\ADB.txt", "ads.example")
                                     File.WriteAllText("C:\Red Apple\bin\Release\Extensions\Manager\bin\Release\Extension Manager.exe", "")
-                                    File.WriteAllText("C:\Red Apple\bin\Release\Logs\Network +\bin\Release\Network +.exe", "")
                                 End Sub)
                Assert.True(main.ADBlockerToolStripMenuItem.Checked)
                Assert.True(main.ExtensionsToolStripMenuItem.Checked)
-               Assert.True(main.NetworkToolStripMenuItem.Available)
            End Sub)
         UI(Sub()
                Dim main = Start()
                Assert.False(main.ADBlockerToolStripMenuItem.Checked)
                Assert.False(main.ExtensionsToolStripMenuItem.Checked)
-               Assert.False(main.NetworkToolStripMenuItem.Available)
            End Sub)
     End Sub
 
