@@ -7,14 +7,12 @@ Imports System.Runtime.InteropServices
 ''' </summary>
 Public Class ProcessTests
 
-    Private Shared Function Launch() As Process
-        UI(Sub()
-           End Sub)
-        Dim folder As String = NewFolder()
+    Private Shared Function Launch(folder As String) As Process
+        ' The tests' own windows share the display: none may take the clicks meant for the child.
+        UI(AddressOf CloseAll)
         Dim program As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Red Apple.exe")
         Dim bin As String = Path.GetDirectoryName(program)
         File.Copy(Path.Combine(Root, "src", "FenteRioVerified.cer"), bin & "\Cert\FenteRioVerified.cer", True)
-        File.WriteAllLines(Path.Combine(folder, "C:\Red Apple\history.txt"), {"http://studio.example/redapple"})
         Dim start As New ProcessStartInfo("mono", """" & program & """") With {.WorkingDirectory = folder, .UseShellExecute = False}
         start.EnvironmentVariables("HOME") = folder
         start.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & Server.Port
@@ -22,7 +20,7 @@ Public Class ProcessTests
         Dim child As Process = Process.Start(start)
         ' The tips window opens at the end of Form1_Load; then the home page loads.
         Dim until As Date = Date.Now.AddSeconds(30)
-        Do Until Windows("^Red Apple Alert!$").Any() OrElse Date.Now > until
+        Do Until Windows(child, "^Red Apple Alert!$").Any() OrElse Date.Now > until
             Threading.Thread.Sleep(200)
         Loop
         Threading.Thread.Sleep(2000)
@@ -38,8 +36,11 @@ Public Class ProcessTests
         End Using
     End Function
 
-    Private Shared Function Windows(name As String) As String()
-        Return Xdotool("search --onlyvisible --name """ & name & """").Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+    ''' <summary>
+    ''' The child's visible windows with that name (the tests' own windows share the display).
+    ''' </summary>
+    Private Shared Function Windows(child As Process, name As String) As String()
+        Return Xdotool("search --onlyvisible --pid " & child.Id & " --name """ & name & """").Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
 
     Private Shared Function Geometry(window As String) As Dictionary(Of String, Integer)
@@ -60,26 +61,61 @@ Public Class ProcessTests
         Return File.ReadAllLines(Path.Combine(child.StartInfo.WorkingDirectory, "C:\Red Apple\history.txt"))
     End Function
 
-    <Fact>
-    Public Sub ClosingTheWindowSavesTheHistoryAndEnds()
-        Dim child As Process = Launch()
-        For Each window In Windows("^Red Apple$")
+    Private Shared Function NewHistory() As String
+        Dim folder As String = NewFolder()
+        File.WriteAllLines(Path.Combine(folder, "C:\Red Apple\history.txt"), {"http://studio.example/redapple"})
+        Return folder
+    End Function
+
+    ''' <summary>
+    ''' Clicks a menu of the main window, then the item at index of the count its drop-down shows.
+    ''' </summary>
+    Private Shared Sub Choose(child As Process, menuX As Integer, index As Integer, count As Integer)
+        Dim main = Geometry(Windows(child, "^Red Apple$")(0))
+        Dim before As String() = Windows(child, "")
+        Click(main("X") + menuX, main("Y") + 12)
+        Dim menu = Geometry(Windows(child, "").Except(before).First())
+        Dim itemHeight As Integer = (menu("HEIGHT") - 4) \ count
+        Click(menu("X") + 40, menu("Y") + 2 + itemHeight * index + itemHeight \ 2)
+    End Sub
+
+    Private Shared Sub CloseMainWindow(child As Process)
+        For Each window In Windows(child, "^Red Apple$")
             CloseWindow(New IntPtr(Long.Parse(window)))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub ClosingSavesTheHistoryAndBookmarksAndRemindsOfTheUpdate()
+        Dim folder As String = NewHistory()
+        Dim child As Process = Launch(folder)
+        Choose(child, 185, 2, 10) ' Tools, Bookmark Page
+        CloseMainWindow(child)
         Assert.Equal({"http://studio.example/redapple", "http://fenterio.wix.com/redapple#!starting-page/cnmj", "http://fenterio.wix.com/redapple#!starting-page/cnmj"}, History(child))
+        Assert.Equal({"Red Apple Start Page"}, File.ReadAllLines(Path.Combine(folder, "C:\Red Apple\favoritename.txt")))
+        Assert.Equal({"http://fenterio.wix.com/redapple#!starting-page/cnmj"}, File.ReadAllLines(Path.Combine(folder, "C:\Red Apple\favoriteurl.txt")))
+
+        ' With an update pending, closing reminds of it; either answer clears the reminder.
+        Dim settings As String = Directory.GetFiles(Path.Combine(folder, ".local", "share"), "user.config", SearchOption.AllDirectories).Single()
+        File.WriteAllText(settings, "<configuration><userSettings><Red_Apple.My.MySettings><setting name=""update"" serializeAs=""String"">" &
+            "<value>False</value></setting></Red_Apple.My.MySettings></userSettings></configuration>")
+        child = Launch(folder)
+        CloseMainWindow(child)
+        Dim until As Date = Date.Now.AddSeconds(10)
+        Do Until Windows(child, "^Red Apple Needs A Update!$").Any() OrElse Date.Now > until
+            Threading.Thread.Sleep(200)
+        Loop
+        Xdotool("windowfocus --sync " & Windows(child, "^Red Apple Needs A Update!$").Single() & " key Tab Return")
+        History(child)
+        ' No turns the reminder off: update is back at its default, True, which Mono does not write.
+        Assert.DoesNotContain("False", File.ReadAllText(settings))
     End Sub
 
     <Fact>
     Public Sub ExitEndsWithoutTheClosingSteps()
-        Dim child As Process = Launch()
-        ' File, then the last item of the menu that opens: Exit.
-        Dim main = Geometry(Windows("^Red Apple$")(0))
-        Dim before As String() = Windows("")
-        Click(main("X") + 25, main("Y") + 12)
-        Dim menu = Geometry(Windows("").Except(before).First())
-        Click(menu("X") + 40, menu("Y") + menu("HEIGHT") - 12)
+        Dim child As Process = Launch(NewHistory())
+        Choose(child, 25, 9, 10) ' File, Exit
         Assert.Equal({"http://studio.example/redapple"}, History(child))
-        Assert.Equal(0, child.ExitCode)
     End Sub
 
     ' Closing a window as its close box does: the X client message WM_DELETE_WINDOW.

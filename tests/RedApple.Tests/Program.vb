@@ -106,9 +106,7 @@ Friend Module Program
     ''' user saved before, and waits until the first tab shows the home page.
     ''' </summary>
     Function Start(Optional prepare As Action = Nothing) As Red_Apple.Form1
-        For Each form In GetType(Red_Apple.My.MyProject.MyForms).GetProperties()
-            If GetType(Form).IsAssignableFrom(form.PropertyType) Then form.SetValue(Forms, Nothing)
-        Next
+        CloseAll()
         Environment.CurrentDirectory = NewFolder()
         ResetSettings()
         Red_Apple.Options1.historysetting = 0
@@ -118,6 +116,15 @@ Friend Module Program
         WaitFor(Function() main.TabControl1.SelectedTab.Text <> "")
         Return main
     End Function
+
+    ''' <summary>
+    ''' Disposes the program's forms, as when it ends.
+    ''' </summary>
+    Sub CloseAll()
+        For Each form In GetType(Red_Apple.My.MyProject.MyForms).GetProperties()
+            If GetType(Form).IsAssignableFrom(form.PropertyType) Then form.SetValue(Forms, Nothing)
+        Next
+    End Sub
 
     ''' <summary>
     ''' Puts every setting back to its default, as on a first start.
