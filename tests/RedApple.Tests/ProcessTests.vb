@@ -7,6 +7,8 @@ Imports System.Runtime.InteropServices
 ''' </summary>
 Public Class ProcessTests
 
+    Private Shared splashShown As Boolean
+
     Private Shared Function Launch(folder As String) As Process
         ' The tests' own windows share the display: none may take the clicks meant for the child.
         UI(AddressOf CloseAll)
@@ -18,10 +20,13 @@ Public Class ProcessTests
         start.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & Server.Port
         start.EnvironmentVariables("MONO_BROWSER_ENGINE") = "webkit"
         Dim child As Process = Process.Start(start)
-        ' The tips window opens at the end of Form1_Load; then the home page loads.
+        ' The splash screen shows first; the tips window opens at the end of Form1_Load, then the
+        ' home page loads.
+        splashShown = False
         Dim until As Date = Date.Now.AddSeconds(30)
         Do Until Windows(child, "^Red Apple Alert!$").Any() OrElse Date.Now > until
-            Threading.Thread.Sleep(200)
+            splashShown = splashShown OrElse Windows(child, "^Starting\.\.\.$").Any()
+            Threading.Thread.Sleep(100)
         Loop
         Threading.Thread.Sleep(2000)
         Return child
@@ -89,6 +94,7 @@ Public Class ProcessTests
     Public Sub ClosingSavesTheHistoryAndBookmarksAndRemindsOfTheUpdate()
         Dim folder As String = NewHistory()
         Dim child As Process = Launch(folder)
+        Assert.True(splashShown)
         Choose(child, 185, 2, 10) ' Tools, Bookmark Page
         CloseMainWindow(child)
         Assert.Equal({"http://studio.example/redapple", "http://fenterio.wix.com/redapple#!starting-page/cnmj", "http://fenterio.wix.com/redapple#!starting-page/cnmj"}, History(child))
