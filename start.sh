@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # Starts Red Apple as a user starts it: builds when needed, starts the server stand-in on
 # 127.0.0.1 and points the program at it (http_proxy), prepares the working folder with the
-# placeholders under the names the program opens, and runs the program there with mono.
+# placeholders under the names the program opens, and runs the program there with mono, its
+# designers' font measured as on Windows (fonts.conf).
 # The server stops when the program ends. Needs an X display (or: xvfb-run -a ./start.sh).
 set -euo pipefail
 root="$(cd "$(dirname "$0")" && pwd)"
@@ -24,6 +25,6 @@ mono "$servers" "$port" &
 server=$!
 trap 'kill "$server" 2>/dev/null' EXIT
 for _ in $(seq 100); do (echo > "/dev/tcp/127.0.0.1/$port") 2>/dev/null && break; sleep 0.1; done
-export http_proxy="http://127.0.0.1:$port" MONO_BROWSER_ENGINE=webkit
+export http_proxy="http://127.0.0.1:$port" MONO_BROWSER_ENGINE=webkit FONTCONFIG_FILE="$root/fonts.conf"
 cd "$work"
 mono "$exe"

@@ -4,6 +4,29 @@
 Public Class BrowserEngine
     Inherits WebBrowser
 
+    Private enabling As Boolean
+
+    ''' <summary>
+    ''' Mono's Control.OnEnabledChanged calls Refresh, which a WebBrowser takes as a reload: a modal
+    ''' dialog that disables the window would reload every tab. As on Windows, that only repaints.
+    ''' </summary>
+    Protected Overrides Sub OnEnabledChanged(e As EventArgs)
+        enabling = True
+        Try
+            MyBase.OnEnabledChanged(e)
+        Finally
+            enabling = False
+        End Try
+    End Sub
+
+    Public Overrides Sub Refresh()
+        If enabling Then
+            Invalidate()
+        Else
+            MyBase.Refresh()
+        End If
+    End Sub
+
     ''' <summary>
     ''' A completed page names its tab, shows its address while its tab is selected, and goes into
     ''' the history unless private browsing turned the history off.

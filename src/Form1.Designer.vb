@@ -471,6 +471,8 @@ Partial Class Form1
         'ToolStrip1
         '
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnback, Me.btnrefresh, Me.btnforward, Me.btnhome, Me.ToolStripSeparator1, Me.ToolStripLabel1, Me.txturl, Me.ToolStripSeparator2, Me.btnadd, Me.btnremove, Me.ToolStripSeparator3, Me.btnfavorites, Me.btnhistory, Me.btnHTMLview, Me.ToolStripSeparator4, Me.ToolStripLabel2, Me.cmbsearchengines, Me.ToolStripLabel3, Me.txtengine, Me.ToolStripSeparator5})
+        ' Its items are wider than the window: they wrap onto a second row, not into the overflow menu.
+        Me.ToolStrip1.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.Flow
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(1100, 25)
@@ -594,6 +596,8 @@ Partial Class Form1
         Me.txturl.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.CustomSource
         Me.txturl.Name = "txturl"
         Me.txturl.Size = New System.Drawing.Size(400, 25)
+        ' Mono sizes a ToolStripTextBox from its text: its box keeps the designed width as its minimum.
+        Me.txturl.TextBox.MinimumSize = New System.Drawing.Size(400, 0)
         '
         'cmbsearchengines
         '
@@ -605,6 +609,7 @@ Partial Class Form1
         '
         Me.txtengine.Name = "txtengine"
         Me.txtengine.Size = New System.Drawing.Size(150, 25)
+        Me.txtengine.TextBox.MinimumSize = New System.Drawing.Size(150, 0)
         '
         'ToolStrip3
         '

@@ -39,6 +39,7 @@ Namespace ComponentFactory.Krypton.Toolkit
 
         Private _text As String = ""
         Private _textExtra As String = ""
+        Private showingCaption As Boolean
 
         Public Property AllowFormChrome As Boolean = True
         Public Property GroupBackStyle As PaletteBackStyle
@@ -47,11 +48,12 @@ Namespace ComponentFactory.Krypton.Toolkit
 
         Public Overrides Property Text As String
             Get
+                If showingCaption Then Return Caption()
                 Return _text
             End Get
             Set(value As String)
                 _text = value
-                MyBase.Text = Caption()
+                ShowCaption()
             End Set
         End Property
 
@@ -61,7 +63,7 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Get
             Set(value As String)
                 _textExtra = value
-                MyBase.Text = Caption()
+                ShowCaption()
             End Set
         End Property
 
@@ -81,6 +83,17 @@ Namespace ComponentFactory.Krypton.Toolkit
                 Return params
             End Get
         End Property
+
+        ' Mono's Form writes its title from Text when the base Text changes, so Text gives the whole
+        ' caption meanwhile.
+        Private Sub ShowCaption()
+            showingCaption = True
+            Try
+                MyBase.Text = Caption()
+            Finally
+                showingCaption = False
+            End Try
+        End Sub
 
         Private Function Caption() As String
             If String.IsNullOrEmpty(_textExtra) Then Return _text

@@ -30,6 +30,10 @@ Public Class BrowsingTests
     Public Sub SearchesWithTheChosenEngine()
         UI(Sub()
                Dim main = Start()
+               ' Both boxes show at their designed widths, the search box on the strip itself.
+               Assert.Equal(400, main.txturl.TextBox.Width)
+               Assert.Equal(150, main.txtengine.TextBox.Width)
+               Assert.Equal(ToolStripItemPlacement.Main, main.txtengine.Placement)
                main.txtengine.Text = "apples"
                Dim engines = {"http://www.bing.com/search?q=apples",
                               "https://www.google.com/search?q=apples",

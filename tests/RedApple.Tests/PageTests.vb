@@ -32,6 +32,25 @@ Public Class PageTests
            End Sub)
     End Sub
 
+    ' A modal dialog disables and enables the window: no tab reloads, so the opened file stays and
+    ' the history gets nothing.
+    <Fact>
+    Public Sub ADialogLeavesTheTabsAsTheyAre()
+        UI(Sub()
+               Dim main = Start()
+               WaitForPage(main, "http://fenterio.wix.com/redapple")
+               Dim page As String = Path.Combine(Environment.CurrentDirectory, "notes.txt")
+               File.WriteAllText(page, "<html><head><title>Notes</title></head><body>My notes</body></html>")
+               Answering({page}, Sub() main.OpenToolStripMenuItem.PerformClick())
+               Pump(300)
+               Dim loads As Integer = Forms.history.Lsthistory.Items.Count
+               Answering({"OK"}, Sub() main.AboutToolStripMenuItem.PerformClick())
+               Pump(300)
+               Assert.Contains("My notes", Browser(main).DocumentText)
+               Assert.Equal(loads, Forms.history.Lsthistory.Items.Count)
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub SavesThePageAsTextOrHtml()
         UI(Sub()

@@ -9,7 +9,7 @@ Public Class ProcessTests
 
     Private Shared splashShown As Boolean
 
-    Private Shared Function Launch(folder As String) As Process
+    Private Shared Function Launch(folder As String, Optional ready As String = "^Red Apple Alert!$") As Process
         ' The tests' own windows share the display: none may take the clicks meant for the child.
         UI(AddressOf CloseAll)
         Dim program As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Red Apple.exe")
@@ -21,24 +21,15 @@ Public Class ProcessTests
         start.EnvironmentVariables("MONO_BROWSER_ENGINE") = "webkit"
         Dim child As Process = Process.Start(start)
         ' The splash screen shows first; the tips window opens at the end of Form1_Load, then the
-        ' home page loads.
+        ' home page loads (its tab then has the page's title).
         splashShown = False
         Dim until As Date = Date.Now.AddSeconds(30)
-        Do Until Windows(child, "^Red Apple Alert!$").Any() OrElse Date.Now > until
+        Do Until Windows(child, ready).Any() OrElse Date.Now > until
             splashShown = splashShown OrElse Windows(child, "^Starting\.\.\.$").Any()
             Threading.Thread.Sleep(100)
         Loop
         Threading.Thread.Sleep(2000)
         Return child
-    End Function
-
-    Private Shared Function Xdotool(arguments As String) As String
-        Dim command As New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using tool As Process = Process.Start(command)
-            Dim output As String = tool.StandardOutput.ReadToEnd()
-            tool.WaitForExit()
-            Return output
-        End Using
     End Function
 
     ''' <summary>
@@ -103,8 +94,10 @@ Public Class ProcessTests
 
         ' With an update pending, closing reminds of it; either answer clears the reminder.
         Dim settings As String = Directory.GetFiles(Path.Combine(folder, ".local", "share"), "user.config", SearchOption.AllDirectories).Single()
-        File.WriteAllText(settings, "<configuration><userSettings><Red_Apple.My.MySettings><setting name=""update"" serializeAs=""String"">" &
-            "<value>False</value></setting></Red_Apple.My.MySettings></userSettings></configuration>")
+        Dim config As XDocument = XDocument.Load(settings)
+        Dim update As Func(Of XElement) = Function() config.Descendants("setting").Single(Function(setting) setting.@name = "update").<value>.Single()
+        update().Value = "False"
+        config.Save(settings)
         child = Launch(folder)
         CloseMainWindow(child)
         Dim until As Date = Date.Now.AddSeconds(10)
@@ -113,8 +106,30 @@ Public Class ProcessTests
         Loop
         Xdotool("windowfocus --sync " & Windows(child, "^Red Apple Needs A Update!$").Single() & " key Tab Return")
         History(child)
-        ' No turns the reminder off: update is back at its default, True, which Mono does not write.
-        Assert.DoesNotContain("False", File.ReadAllText(settings))
+        ' No turns the reminder off.
+        config = XDocument.Load(settings)
+        Assert.Equal("True", update().Value)
+    End Sub
+
+    ''' <summary>
+    ''' What a job saves in the settings is read back on the next start: the tips window's "Don't
+    ''' Show again" keeps it closed.
+    ''' </summary>
+    <Fact>
+    Public Sub TheTipsWindowStaysClosedAfterDontShowAgain()
+        Dim folder As String = NewHistory()
+        Dim child As Process = Launch(folder)
+        Dim tips As String = Windows(child, "^Red Apple Alert!$").Single()
+        Dim box = Geometry(tips)
+        Click(box("X") + 10, box("Y") + 146) ' Don't Show again, at 2, 138 in the window
+        CloseWindow(New IntPtr(Long.Parse(tips)))
+        Threading.Thread.Sleep(1000)
+        CloseMainWindow(child)
+        History(child)
+        child = Launch(folder, "^Red Apple Start Page$")
+        Assert.Empty(Windows(child, "^Red Apple Alert!$"))
+        CloseMainWindow(child)
+        History(child)
     End Sub
 
     <Fact>

@@ -21,6 +21,8 @@ Friend Module Program
     ' module's constructor: the UI thread reads this module's fields).
     Private Sub Begin()
         Environment.SetEnvironmentVariable("MONO_BROWSER_ENGINE", "webkit")
+        ' As start.sh gives it, before the first font is measured (the child processes inherit it).
+        Environment.SetEnvironmentVariable("FONTCONFIG_FILE", Path.Combine(Root, "fonts.conf"))
         Server.Start(0)
         WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & Server.Port)
         ' As the program's app.config sets it (the test host reads its own configuration).
@@ -247,6 +249,18 @@ Friend Module Program
             controls.OfType(Of Button)().First(Function(button) button.DialogResult = DialogResult.OK).PerformClick()
         End If
     End Sub
+
+    ''' <summary>
+    ''' Runs xdotool, which sees the windows on the display as the user does, and returns what it printed.
+    ''' </summary>
+    Function Xdotool(arguments As String) As String
+        Dim command As New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using tool As Process = Process.Start(command)
+            Dim output As String = tool.StandardOutput.ReadToEnd()
+            tool.WaitForExit()
+            Return output
+        End Using
+    End Function
 
     Function Descendants(parent As Control) As List(Of Control)
         Dim all As New List(Of Control)

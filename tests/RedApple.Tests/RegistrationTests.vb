@@ -22,6 +22,7 @@ Public Class RegistrationTests
                Dim register = StartUnregistered()
                Assert.True(register.Visible)
                Assert.Equal("Deactivated", register.LabelControl3.Text)
+               Assert.True(register.ClientRectangle.Contains(register.SimpleButton1.Bounds))
                register.TextBox2.Text = New String("A"c, 83)
                Dim texts = Answering({"OK"}, Sub() register.SimpleButton1.PerformClick())
                Assert.Equal("Sorry but this does not look to be a long enough serial code to actiave!", texts(0))
@@ -41,6 +42,8 @@ Public Class RegistrationTests
                Assert.StartsWith("You picked to use the trial. Trial Times Remaining: 0", texts(0))
                Assert.Equal(0, Settings.trialnumber)
                Assert.Equal("Activated (Trial)", register.LabelControl3.Text)
+               ' The title bar shows TextExtra.
+               Assert.NotEmpty(Xdotool("search --onlyvisible --name ""^Registration - Trial is Activated!$"""))
                Assert.True(Forms.registerYES.Visible)
                Assert.True(Forms.Form1.MediaFileToolStripMenuItem.Available)
                texts = Answering({"OK"}, Sub() register.SimpleButton4.PerformClick())
