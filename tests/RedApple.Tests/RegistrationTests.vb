@@ -22,6 +22,9 @@ Public Class RegistrationTests
                Dim register = StartUnregistered()
                Assert.True(register.Visible)
                Assert.Equal("Deactivated", register.LabelControl3.Text)
+               ' The window keeps its designed size (a window manager holds it to its MaximumSize),
+               ' the Activate button inside it.
+               Assert.Equal(New Size(744, 242), register.ClientSize)
                Assert.True(register.ClientRectangle.Contains(register.SimpleButton1.Bounds))
                register.TextBox2.Text = New String("A"c, 83)
                Dim texts = Answering({"OK"}, Sub() register.SimpleButton1.PerformClick())

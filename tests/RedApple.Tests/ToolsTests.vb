@@ -13,7 +13,6 @@ Public Class ToolsTests
                WaitForPage(main, "http://fenterio.wix.com/redapple")
                Dim texts = Answering({"150"}, Sub() main.ZoomToolStripMenuItem.PerformClick())
                Assert.Contains("Enter the zoom level in percent.", texts(0))
-               Pump(300)
                Assert.Equal("zoom: 150%", Zoom(main))
                main.ToolStripButton1.PerformClick()
                Assert.Equal("zoom: 160%", Zoom(main))
