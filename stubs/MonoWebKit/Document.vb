@@ -26,6 +26,14 @@ Namespace Mono.WebKit
         ' The document's text: DocumentElement.OuterHTML reads it, and setting it replaces the document.
         Friend Property Text As String
 
+        ' Raised when DocumentText (DocumentElement.OuterHTML) replaces the text: as on Windows, that is a load.
+        Friend Event Replaced As EventHandler
+
+        Friend Sub Replace(value As String)
+            Text = value
+            RaiseEvent Replaced(Me, EventArgs.Empty)
+        End Sub
+
         Public ReadOnly Property Url As String Implements IDocument.Url
             Get
                 Return address
@@ -249,7 +257,7 @@ Namespace Mono.WebKit
             End Get
             Set(value As String)
                 If tag <> "HTML" Then Throw New NotSupportedException()
-                page.Text = value
+                page.Replace(value)
             End Set
         End Property
 

@@ -83,7 +83,7 @@ Namespace Mono.WebKit
     ' the control, posted through the SynchronizationContext it had then (raised at once when it had none).
     Friend Class Engine
         Private ReadOnly history As Navigation
-        Private current As Document
+        Private WithEvents current As Document
         Private context As SynchronizationContext
         Private stopped As Boolean
 
@@ -176,6 +176,11 @@ Namespace Mono.WebKit
             RaiseEvent ProgressChanged(Me, New ProgressChangedEventArgs(page.Text.Length, page.Text.Length))
             RaiseEvent StatusChanged(Me, New StatusChangedEventArgs(status, 0))
             RaiseEvent LoadFinished(Me, New LoadFinishedEventArgs(page.Url))
+        End Sub
+
+        ' A document whose text DocumentText replaced is reported as loaded at once, before the setter returns.
+        Private Sub current_Replaced(sender As Object, e As EventArgs) Handles current.Replaced
+            Raise(current, "Done")
         End Sub
 
         ' The text at the address, or a short error page; status tells which.

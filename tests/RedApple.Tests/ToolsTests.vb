@@ -23,6 +23,21 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub ZoomsTheTabOfAnOpenedFile()
+        UI(Sub()
+               Dim main = Start()
+               Dim page As String = Path.Combine(Environment.CurrentDirectory, "zoomed.txt")
+               File.WriteAllText(page, "<html><head><title>Zoomed</title></head><body>Zoomed text</body></html>")
+               Answering({page}, Sub() main.OpenToolStripMenuItem.PerformClick())
+               Answering({"150"}, Sub() main.ZoomToolStripMenuItem.PerformClick())
+               Assert.Equal("zoom: 150%", Zoom(main))
+               Assert.Contains("Zoomed text", Browser(main).DocumentText)
+               Assert.Equal(page, main.TabControl1.SelectedTab.Text)
+               Assert.Equal(page, main.txturl.Text)
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ThePadlockShowsForSecurePages()
         UI(Sub()
                Dim main = Start()
