@@ -16,7 +16,6 @@ Partial Public Class Form1
             If close = Windows.Forms.DialogResult.Yes Then
                 My.Settings.windows = False
                 My.Settings.Save()
-                End
             Else
                 e.Cancel = True
                 Exit Sub
@@ -278,6 +277,7 @@ Partial Public Class Form1
                     If System.IO.File.Exists("C:\Red Apple\bin\Release\Logs\Style.txt") = True Then
                         Dim ReadHistoryFile3 As New IO.StreamReader("C:\Red Apple\bin\Release\Logs\Style.txt")
                         Dim OutString3 As String = ReadHistoryFile3.ReadToEnd
+                        ReadHistoryFile3.Close()
                         If OutString3 = "black" Then
                             KryptonManager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Black
 
@@ -348,20 +348,14 @@ Partial Public Class Form1
 #Region "Certificate"
     Private Shared Sub InstallCertificate(ByVal cerFileName As String)
         Dim xCert As New System.Security.Cryptography.X509Certificates.X509Certificate2(cerFileName)
-        Dim Store_TrustedPublisher As New System.Security.Cryptography.X509Certificates.X509Store(System.Security.Cryptography.X509Certificates.StoreName.TrustedPublisher, System.Security.Cryptography.X509Certificates.StoreLocation.LocalMachine)
-        Dim Store_RootCA As New System.Security.Cryptography.X509Certificates.X509Store(System.Security.Cryptography.X509Certificates.StoreName.AuthRoot, System.Security.Cryptography.X509Certificates.StoreLocation.LocalMachine)
-        Dim Store_CA As New System.Security.Cryptography.X509Certificates.X509Store(System.Security.Cryptography.X509Certificates.StoreName.CertificateAuthority, System.Security.Cryptography.X509Certificates.StoreLocation.LocalMachine)
-        Dim Store_TrustedPeople As New System.Security.Cryptography.X509Certificates.X509Store(System.Security.Cryptography.X509Certificates.StoreName.TrustedPeople, System.Security.Cryptography.X509Certificates.StoreLocation.LocalMachine)
+        ' The publisher's certificate is trusted for this user as that publisher alone, never as a
+        ' root or issuing authority of the machine.
+        Dim Store_TrustedPublisher As New System.Security.Cryptography.X509Certificates.X509Store(System.Security.Cryptography.X509Certificates.StoreName.TrustedPublisher, System.Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
+        Dim Store_TrustedPeople As New System.Security.Cryptography.X509Certificates.X509Store(System.Security.Cryptography.X509Certificates.StoreName.TrustedPeople, System.Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
         Try
             Store_TrustedPublisher.Open(System.Security.Cryptography.X509Certificates.OpenFlags.ReadWrite)
             Store_TrustedPublisher.Add(xCert)
             Store_TrustedPublisher.Close()
-            Store_RootCA.Open(System.Security.Cryptography.X509Certificates.OpenFlags.ReadWrite)
-            Store_RootCA.Add(xCert)
-            Store_RootCA.Close()
-            Store_CA.Open(System.Security.Cryptography.X509Certificates.OpenFlags.ReadWrite)
-            Store_CA.Add(xCert)
-            Store_CA.Close()
             Store_TrustedPeople.Open(System.Security.Cryptography.X509Certificates.OpenFlags.ReadWrite)
             Store_TrustedPeople.Add(xCert)
             Store_TrustedPeople.Close()
@@ -426,17 +420,17 @@ Partial Public Class Form1
     End Sub
 #End Region
     Private Sub btnback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnback.Click
-        BackgroundWorker2.RunWorkerAsync()
+        If Not BackgroundWorker2.IsBusy Then BackgroundWorker2.RunWorkerAsync()
 
     End Sub
     Private Sub btnrefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnrefresh.Click
-        BackgroundWorker3.RunWorkerAsync()
+        If Not BackgroundWorker3.IsBusy Then BackgroundWorker3.RunWorkerAsync()
     End Sub
     Private Sub btnforward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnforward.Click
-        BackgroundWorker4.RunWorkerAsync()
+        If Not BackgroundWorker4.IsBusy Then BackgroundWorker4.RunWorkerAsync()
 
     End Sub
     Private Sub btnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnhome.Click
-        BackgroundWorker1.RunWorkerAsync()
+        If Not BackgroundWorker1.IsBusy Then BackgroundWorker1.RunWorkerAsync()
     End Sub
 End Class

@@ -15,8 +15,8 @@ Partial Public Class Form1
         If e.KeyCode = Keys.Enter Then
             '' Have to suppressKeypress so the link can be navigated to
             e.SuppressKeyPress = True
-            ' RunWorkerAsync throws if BackgroundWorker5 is still busy from an earlier Enter.
-            BackgroundWorker5.RunWorkerAsync()
+            ' An Enter while BackgroundWorker5 is still busy from an earlier one is left out.
+            If Not BackgroundWorker5.IsBusy Then BackgroundWorker5.RunWorkerAsync()
         End If
 
     End Sub
@@ -50,42 +50,42 @@ Partial Public Class Form1
             Case 0
                 If e.KeyCode = Keys.Enter Then
 
-                    currentBrowser.Navigate("http://www.bing.com/search?q=" + txtengine.Text)
+                    currentBrowser.Navigate("http://www.bing.com/search?q=" + Uri.EscapeDataString(txtengine.Text))
                     e.SuppressKeyPress = True
 
                 End If
             Case 1
                 If e.KeyCode = Keys.Enter Then
 
-                    currentBrowser.Navigate("https://www.google.com/search?q=" + txtengine.Text)
+                    currentBrowser.Navigate("https://www.google.com/search?q=" + Uri.EscapeDataString(txtengine.Text))
                     e.SuppressKeyPress = True
 
                 End If
             Case 2
                 If e.KeyCode = Keys.Enter Then
 
-                    currentBrowser.Navigate("http://search.yahoo.com/search;_ylt=AuVQY0c_CKibmcEjSxCX2AabvZx4?p=" + txtengine.Text)
+                    currentBrowser.Navigate("http://search.yahoo.com/search;_ylt=AuVQY0c_CKibmcEjSxCX2AabvZx4?p=" + Uri.EscapeDataString(txtengine.Text))
                     e.SuppressKeyPress = True
 
                 End If
             Case 3
                 If e.KeyCode = Keys.Enter Then
 
-                    currentBrowser.Navigate("http://www.youtube.com/results?search_query=" + txtengine.Text)
+                    currentBrowser.Navigate("http://www.youtube.com/results?search_query=" + Uri.EscapeDataString(txtengine.Text))
                     e.SuppressKeyPress = True
 
                 End If
             Case 4
                 If e.KeyCode = Keys.Enter Then
 
-                    currentBrowser.Navigate("http://www.ebay.com/sch/i.html?_trksid=p2050601.m570.l1313.TR11.TRC1.A0.Xtest&_nkw=" + txtengine.Text)
+                    currentBrowser.Navigate("http://www.ebay.com/sch/i.html?_trksid=p2050601.m570.l1313.TR11.TRC1.A0.Xtest&_nkw=" + Uri.EscapeDataString(txtengine.Text))
                     e.SuppressKeyPress = True
 
                 End If
             Case 5
                 If e.KeyCode = Keys.Enter Then
 
-                    currentBrowser.Navigate("https://duckduckgo.com/?q=" + txtengine.Text)
+                    currentBrowser.Navigate("https://duckduckgo.com/?q=" + Uri.EscapeDataString(txtengine.Text))
                     e.SuppressKeyPress = True
 
                 End If
@@ -94,7 +94,7 @@ Partial Public Class Form1
 
                     ' This case appends the text as a page path, while the other cases pass it as
                     ' a query value.
-                    currentBrowser.Navigate("http://en.wikipedia.org/wiki/" + txtengine.Text)
+                    currentBrowser.Navigate("http://en.wikipedia.org/wiki/" + Uri.EscapeDataString(txtengine.Text))
                     e.SuppressKeyPress = True
 
                 End If
@@ -255,13 +255,14 @@ Partial Public Class Form1
                             TabPage.Controls.Add(currentBrowser)
                             currentBrowser.Dock = DockStyle.Fill
                             currentBrowser.DocumentText = myFile.ReadToEnd
+                            myFile.Close()
                             Me.TabControl1.SelectedTab = TabPage
                             ' The full file path becomes both the tab caption and the address box
                             ' text.
                             Me.TabControl1.SelectedTab.Text = OpenFileDialog1.FileName
                             txturl.Text = OpenFileDialog1.FileName
                         Catch ex As Exception
-
+                            KryptonMessageBox.Show("Red Apple can not open " & OpenFileDialog1.FileName & "!" & vbCrLf & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     Else
                         Try
@@ -277,15 +278,19 @@ Partial Public Class Form1
                             TabPage.Controls.Add(currentBrowser)
                             currentBrowser.Dock = DockStyle.Fill
                             currentBrowser.DocumentText = myFile.ReadToEnd
+                            myFile.Close()
                             Me.TabControl1.SelectedTab = TabPage
                             Me.TabControl1.SelectedTab.Text = OpenFileDialog1.FileName
                             txturl.Text = OpenFileDialog1.FileName
                         Catch ex As Exception
+                            KryptonMessageBox.Show("Red Apple can not open " & OpenFileDialog1.FileName & "!" & vbCrLf & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
+                    fileStream.Close()
                 End If
 
             Catch Ex As Exception
+                KryptonMessageBox.Show("Red Apple can not open " & OpenFileDialog1.FileName & "!" & vbCrLf & Ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         End If
@@ -294,7 +299,7 @@ Partial Public Class Form1
 
     Private Sub ListBox2_DoubleClick(sender As Object, e As EventArgs) Handles ListBox2.MouseDoubleClick
         ' A history entry opens in a new tab and leaves the current one where it is.
-        addtabhis(Me.TabControl1, ListBox2.SelectedItem.ToString())
+        If ListBox2.SelectedItem IsNot Nothing Then addtabhis(Me.TabControl1, ListBox2.SelectedItem.ToString())
     End Sub
 
     Private Sub SaveHTMLToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveHTMLToolStripMenuItem.Click
@@ -376,6 +381,7 @@ Partial Public Class Form1
 
     Private Sub DeleteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteToolStripMenuItem.Click
 
+        My.Settings.favoritesite.Remove(ListBox1.SelectedItem)
         ListBox1.Items.Remove(ListBox1.SelectedItem)
         ListBox1.Update()
         My.Settings.Save()
@@ -424,8 +430,8 @@ Partial Public Class Form1
                 objWriter.Close()
 
                 ' Setting SelectedIndex raises ListBox1_SelectedIndexChanged, which navigates the
-                ' current tab to the newly selected favorite.
-                ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
+                ' current tab to the new favorite, the page it is on.
+                ListBox1.SelectedIndex = ListBox1.Items.Count - 1
                 ListBox1.BeginUpdate()
                 ListBox1.EndUpdate()
                 My.Settings.Save()
@@ -455,9 +461,10 @@ Partial Public Class Form1
             ' The close image is placed _imageLocation.X in from the right edge of the tab. Its Y
             ' is taken from _imageLocation.Y alone and is not offset by the tab rectangle.
             e.Graphics.DrawImage(CloseBMP, New Point(CloseRect.X + (CloseRect.Width - _imageLocation.X), _imageLocation.Y))
+            CloseBMP.Dispose()
+            BackBrush.Dispose()
 
         Catch ex As Exception
-            End
         End Try
     End Sub
 
@@ -548,6 +555,8 @@ Partial Public Class Form1
             Dim Response As HttpWebResponse = Request.GetResponse()
             Dim Reader As New StreamReader(Response.GetResponseStream())
             Dim Online_Text_File_About As String = Reader.ReadToEnd()
+            Reader.Close()
+            Response.Close()
             Dim Txt_About As String = Online_Text_File_About
 
 
@@ -586,7 +595,7 @@ Partial Public Class Form1
     Private Sub ListBox2_MouseDown(sender As Object, e As MouseEventArgs) Handles ListBox2.MouseDown
         'Open the context menu
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            ContextMenuStrip1.Show()
+            ContextMenuStrip1.Show(ListBox2, e.Location)
 
         End If
 
@@ -599,6 +608,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
 
+        If ListBox2.SelectedItem Is Nothing Then Exit Sub
         'Add selected item to ListBox1
         ListBox1.Items.Add(ListBox2.SelectedItem)
 

@@ -96,7 +96,7 @@ Class PopupNotification
         FormBorderStyle = Windows.Forms.FormBorderStyle.None
         ' Bottom-right corner of the primary screen's working area, using the size set just above.
         ' A 1920 by 1040 working area gives (1620, 960).
-        Location = New Point(Screen.PrimaryScreen.WorkingArea.Width - Me.Width, Screen.PrimaryScreen.WorkingArea.Height - Me.Height)
+        Location = New Point(Screen.PrimaryScreen.WorkingArea.Right - Me.Width, Screen.PrimaryScreen.WorkingArea.Bottom - Me.Height)
     End Sub
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         Dim graphic As Graphics = e.Graphics
@@ -104,7 +104,8 @@ Class PopupNotification
         graphic.Clear(BackColor)
         graphic.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
         ' Every Type value sets the text, both colours and Image. Any other value keeps what the
-        ' last paint set.
+        ' last paint set. An Image that a paint replaces is disposed.
+        Dim previous As Image = Image
         Select Case NotificationType
             Case Type.Notice
                 NotificationText = "NOTICE"
@@ -132,6 +133,7 @@ Class PopupNotification
                 BorderColor = Color.FromArgb(180, 180, 180)
                 Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(Convert.FromBase64String(Help)))
         End Select
+        If previous IsNot Nothing AndAlso previous IsNot Image Then previous.Dispose()
         '=======Draw The Backgournd========
         graphic.DrawRectangle(New Pen(BorderColor), New Rectangle(0, 0, Width - 1, Height - 1))
         graphic.FillRectangle(New SolidBrush(BackColor), New Rectangle(0, 0, Width - 1, Height - 1))

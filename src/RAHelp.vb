@@ -13,6 +13,8 @@ Public Class RAHelp
             Dim read As StreamReader
             read = New StreamReader(response.GetResponseStream())
             URL = read.ReadToEnd
+            read.Close()
+            response.Close()
             TextBox1.Text = URL
             Button1.Select()
         Catch ex As Exception

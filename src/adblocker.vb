@@ -5,11 +5,13 @@ Public Class adblocker
     End Sub
 
     Private Sub adblocker_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Cancelling the close keeps this form alive so it can be shown again. Close calls
-        ' elsewhere only hide it.
-        e.Cancel = True
+        ' Cancelling a user's close keeps this form alive so it can be shown again. Close calls
+        ' elsewhere only hide it. A close for any other reason (application exit, shutdown) goes on.
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
 
-        Me.Visible = False
+            Me.Visible = False
+        End If
     End Sub
 
     Private Sub adblocker_Load(sender As Object, e As EventArgs) Handles MyBase.Load

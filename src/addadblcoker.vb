@@ -3,6 +3,10 @@ Imports ComponentFactory.Krypton.Toolkit
 
 Public Class addadblcoker
 
+    ' The downloads of the running install that have not completed yet, and the first error among them.
+    Private downloads As Integer
+    Private downloadError As Exception
+
     Private Sub addadblcoker_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         Dim state As Boolean = True
         Dim state1 As Boolean = True
@@ -15,6 +19,7 @@ Public Class addadblcoker
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        downloads = 5
         Dim client1 As New WebClient
         client1.DownloadFileAsync(New Uri("http://downloads.example/Server_Data/Red_Apple/Ad-Blocker/ADB.txt"), "C:\Red Apple\bin\Release\Logs\ADB.txt")
         AddHandler client1.DownloadProgressChanged, AddressOf client1_ProgressChanged
@@ -50,58 +55,63 @@ Public Class addadblcoker
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
         Dim percentage As Double = bytesIn / totalBytes * 100
-        ProgressBar4.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        If totalBytes > 0 Then ProgressBar4.Value = Integer.Parse(Math.Truncate(percentage).ToString())
     End Sub
     Private Sub client2_ProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
         Dim percentage As Double = bytesIn / totalBytes * 100
-        ProgressBar5.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        If totalBytes > 0 Then ProgressBar5.Value = Integer.Parse(Math.Truncate(percentage).ToString())
     End Sub
     Private Sub client3_ProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
         Dim percentage As Double = bytesIn / totalBytes * 100
-        ProgressBar6.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        If totalBytes > 0 Then ProgressBar6.Value = Integer.Parse(Math.Truncate(percentage).ToString())
     End Sub
     Private Sub client4_ProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
         Dim percentage As Double = bytesIn / totalBytes * 100
-        ProgressBar7.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        If totalBytes > 0 Then ProgressBar7.Value = Integer.Parse(Math.Truncate(percentage).ToString())
     End Sub
     Private Sub client5_ProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
         Dim percentage As Double = bytesIn / totalBytes * 100
-        ProgressBar8.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        If totalBytes > 0 Then ProgressBar8.Value = Integer.Parse(Math.Truncate(percentage).ToString())
     End Sub
 
     Private Sub client6_ProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
         Dim percentage As Double = bytesIn / totalBytes * 100
-        ProgressBar1.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        If totalBytes > 0 Then ProgressBar1.Value = Integer.Parse(Math.Truncate(percentage).ToString())
     End Sub
     Private Sub client7_ProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
         Dim percentage As Double = bytesIn / totalBytes * 100
-        ProgressBar2.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        If totalBytes > 0 Then ProgressBar2.Value = Integer.Parse(Math.Truncate(percentage).ToString())
     End Sub
     Private Sub client8_ProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
         Dim percentage As Double = bytesIn / totalBytes * 100
-        ProgressBar3.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        If totalBytes > 0 Then ProgressBar3.Value = Integer.Parse(Math.Truncate(percentage).ToString())
     End Sub
 
 
     Private Sub client1_DownloadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        client3_DownloadCompleted(sender, e)
     End Sub
     Private Sub client2_DownloadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        client3_DownloadCompleted(sender, e)
     End Sub
     Private Sub client3_DownloadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        If e.Error IsNot Nothing Then downloadError = e.Error
+        downloads -= 1
+        If downloads > 0 Then Exit Sub
         ProgressBar1.Visible = False
         ProgressBar2.Visible = False
         ProgressBar3.Visible = False
@@ -110,19 +120,26 @@ Public Class addadblcoker
         ProgressBar6.Visible = False
         ProgressBar7.Visible = False
         ProgressBar8.Visible = False
-        verify.Show()
+        If downloadError Is Nothing Then verify.Show() Else KryptonMessageBox.Show("Ad-Blocker could not be installed!" & vbCrLf & downloadError.Message, "Red Apple failed to install Ad-Blocker", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Me.Close()
     End Sub
     Private Sub client4_DownloadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        client3_DownloadCompleted(sender, e)
     End Sub
     Private Sub client5_DownloadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        client3_DownloadCompleted(sender, e)
     End Sub
 
     Private Sub client6_DownloadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        client8_DownloadCompleted(sender, e)
     End Sub
     Private Sub client7_DownloadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        client8_DownloadCompleted(sender, e)
     End Sub
     Private Sub client8_DownloadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        If e.Error IsNot Nothing Then downloadError = e.Error
+        downloads -= 1
+        If downloads > 0 Then Exit Sub
         ProgressBar1.Visible = False
         ProgressBar2.Visible = False
         ProgressBar3.Visible = False
@@ -131,11 +148,12 @@ Public Class addadblcoker
         ProgressBar6.Visible = False
         ProgressBar7.Visible = False
         ProgressBar8.Visible = False
-        KryptonMessageBox.Show("Ad-Blocker (Basic) was successfully installed!", "Red Apple has installed Ad-Blocker", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If downloadError Is Nothing Then KryptonMessageBox.Show("Ad-Blocker (Basic) was successfully installed!", "Red Apple has installed Ad-Blocker", MessageBoxButtons.OK, MessageBoxIcon.Information) Else KryptonMessageBox.Show("Ad-Blocker could not be installed!" & vbCrLf & downloadError.Message, "Red Apple failed to install Ad-Blocker", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Me.Close()
     End Sub
 
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
+        downloads = 3
         Dim client6 As New WebClient
         client6.DownloadFileAsync(New Uri("http://downloads.example/Server_Data/Red_Apple/Ad-Blocker/ADB.txt"), "C:\Red Apple\bin\Release\Logs\ADB.txt")
         AddHandler client6.DownloadProgressChanged, AddressOf client6_ProgressChanged

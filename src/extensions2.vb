@@ -50,6 +50,8 @@ Public Class extensions2
             ' Read the whole contents and return as a string  
 
             HTML = reader.ReadToEnd()
+            reader.Close()
+            response.Close()
         Catch ex As Exception
             ' A failed fetch only shows this message; loading goes on to the install checks below.
             KryptonMessageBox.Show("Error Loading Update File From Server", "Error % 500", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -1,4 +1,7 @@
 Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Threading
 
 Public Class AdBlockerTests
 
@@ -20,6 +23,18 @@ Public Class AdBlockerTests
                WaitFor(Function() File.Exists(Logs & "ADB.txt") AndAlso File.Exists(Logs & "Adblock.dll") AndAlso File.Exists(Logs & "blacklist.xml"))
                Assert.Contains("ads.example", File.ReadAllText(Logs & "ADB.txt"))
            End Sub)
+        ' A download that fails is told as a failure, not as an install.
+        UI(Sub()
+               Dim main = Start()
+               main.ADBlockerToolStripMenuItem.PerformClick()
+               Dim installer = Forms.addadblcoker
+               installer.TabControl1.SelectedIndex = 1
+               Dim texts = Answering({"OK"}, Sub() Downloading("blacklist.xml", "Adblock.dll", Sub()
+                                                                                                    installer.Button2.PerformClick()
+                                                                                                    WaitFor(Function() installer.IsDisposed)
+                                                                                                End Sub))
+               Assert.StartsWith("Ad-Blocker could not be installed!", texts(0))
+           End Sub)
     End Sub
 
     <Fact>
@@ -28,11 +43,15 @@ Public Class AdBlockerTests
                Dim main = Start()
                main.ADBlockerToolStripMenuItem.PerformClick()
                Dim installer = Forms.addadblcoker
-               installer.Button1.PerformClick()
-               WaitFor(Function() installer.IsDisposed)
+               ' The installer closes when all its downloads are done, though one is done long before
+               ' the others, and their sizes are not told.
+               Downloading("Interop.MSHTML.dll", Nothing, Sub()
+                                                              installer.Button1.PerformClick()
+                                                              WaitFor(Function() installer.IsDisposed)
+                                                          End Sub)
                Assert.True(Forms.verify.Visible)
                For Each download In {"ADB.txt", "blacklist.xml", "Interop.MSHTML.dll", "Interop.SHDocVw.dll", "Adblock.dll"}
-                   WaitFor(Function() File.Exists(Logs & download))
+                   Assert.Equal(File.ReadAllBytes(Path.Combine(Server.DataFolder, "downloads.example/Server_Data/Red_Apple/Ad-Blocker", download)), File.ReadAllBytes(Logs & download))
                Next
            End Sub)
     End Sub
@@ -54,6 +73,10 @@ Public Class AdBlockerTests
                Assert.True(Forms.PluginsRA.Visible)
                Assert.False(list.Visible)
                Assert.False(list.IsDisposed)
+               ' Only a user's close is held back: the program's exit goes on.
+               Dim exiting As New FormClosingEventArgs(CloseReason.ApplicationExitCall, False)
+               Raise(list, "OnFormClosing", exiting)
+               Assert.False(exiting.Cancel)
            End Sub)
     End Sub
 
@@ -88,6 +111,53 @@ Public Class AdBlockerTests
                main.ADBlockerToolStripMenuItem.PerformClick()
                Assert.False(Forms.adblocker.CheckBox1.Checked)
            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Runs action with the downloads going through a server that sends no lengths, answers the file
+    ''' first at once and the others half a second after it, and answers missing as not found.
+    ''' </summary>
+    Private Shared Sub Downloading(first As String, missing As String, action As Action)
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim firstDone As New ManualResetEvent(False)
+        Dim serving As New Thread(Sub()
+                                      Try
+                                          Do
+                                              Dim client As TcpClient = listener.AcceptTcpClient()
+                                              Dim answer As New Thread(Sub()
+                                                                           Using client
+                                                                               Dim stream As NetworkStream = client.GetStream()
+                                                                               Dim reader As New StreamReader(stream)
+                                                                               Dim name As String = reader.ReadLine().Split(" "c)(1).Split("/"c).Last()
+                                                                               Do Until reader.ReadLine() = ""
+                                                                               Loop
+                                                                               If name <> first Then firstDone.WaitOne(5000) : Thread.Sleep(500)
+                                                                               Dim data As String = Path.Combine(Server.DataFolder, "downloads.example/Server_Data/Red_Apple/Ad-Blocker", name)
+                                                                               Dim head As Byte() = Text.Encoding.ASCII.GetBytes(If(name = missing, "HTTP/1.1 404 Not Found", "HTTP/1.1 200 OK") & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                                                                               stream.Write(head, 0, head.Length)
+                                                                               If name <> missing Then stream.Write(File.ReadAllBytes(data), 0, CInt(New FileInfo(data).Length))
+                                                                               client.Close()
+                                                                               If name = first Then firstDone.Set()
+                                                                           End Using
+                                                                       End Sub)
+                                              answer.IsBackground = True
+                                              answer.Start()
+                                          Loop
+                                      Catch ex As SocketException
+                                          ' The listener stopped.
+                                      End Try
+                                  End Sub)
+        serving.IsBackground = True
+        serving.Start()
+        Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & CType(listener.LocalEndpoint, IPEndPoint).Port)
+        Try
+            action()
+        Finally
+            WebRequest.DefaultWebProxy = proxy
+            listener.Stop()
+        End Try
     End Sub
 
 End Class

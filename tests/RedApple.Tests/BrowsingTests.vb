@@ -6,6 +6,8 @@ Public Class BrowsingTests
                Dim main = Start()
                WaitForPage(main, "http://fenterio.wix.com/redapple")
                main.txturl.Text = "http://studio.example/redapple-extensions"
+               ' A second Enter or click before the first is handled goes nowhere else.
+               PressEnter(main.txturl)
                PressEnter(main.txturl)
                WaitForPage(main, "http://studio.example/redapple-extensions")
                Assert.Equal("Red Apple Extensions", main.TabControl1.SelectedTab.Text)
@@ -20,6 +22,7 @@ Public Class BrowsingTests
                main.btnrefresh.PerformClick()
                WaitFor(Function() Forms.history.Lsthistory.Items.Count = loads + 1)
                Assert.Equal("http://studio.example/redapple-extensions", main.txturl.Text)
+               main.btnhome.PerformClick()
                main.btnhome.PerformClick()
                WaitForPage(main, "http://fenterio.wix.com/redapple")
                Assert.Equal("http://fenterio.wix.com/redapple#!starting-page/cnmj", main.txturl.Text)

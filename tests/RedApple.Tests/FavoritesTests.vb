@@ -59,9 +59,16 @@ Public Class FavoritesTests
                                 End Sub)
                main.ListBox1.SelectedIndex = 0
                WaitForPage(main, "http://studio.example/redapple")
+               ' Adding the current page chooses it, the page the tab is on, and no other favorite.
+               main.txturl.Text = "http://studio.example/redapple-extensions"
+               PressEnter(main.txturl)
+               WaitForPage(main, "http://studio.example/redapple-extensions")
+               Answering({"OK"}, Sub() main.AddCurrentToolStripMenuItem.PerformClick())
+               Assert.Equal(2, main.ListBox1.SelectedIndex)
                ' Deleting the chosen favorite leaves no selection to go to: the program says so.
                Answering({"OK"}, Sub() main.DeleteToolStripMenuItem.PerformClick())
-               Assert.Equal({"http://studio.example/redapple-donate"}, main.ListBox1.Items.Cast(Of String)())
+               Assert.Equal({"http://studio.example/redapple", "http://studio.example/redapple-donate"}, main.ListBox1.Items.Cast(Of String)())
+               Assert.Equal({"http://studio.example/redapple", "http://studio.example/redapple-donate"}, Settings.favoritesite.Cast(Of String)())
                Dim texts = Answering({"OK"}, Sub() main.DeleteAllToolStripMenuItem.PerformClick())
                Assert.StartsWith("Red Apple Reset your Favorites!", texts(0))
                Assert.Empty(main.ListBox1.Items)

@@ -29,6 +29,12 @@ Public Class HistoryTests
         UI(Sub()
                Dim main = Start(Sub() IO.File.WriteAllLines("C:\Red Apple\history.txt", {"http://studio.example/redapple-donate"}))
                main.btnhistory.PerformClick()
+               ' With no entry chosen, a double-click opens nothing and the menu adds nothing.
+               main.ListBox2.SelectedIndex = -1
+               Raise(main.ListBox2, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+               Assert.Equal(1, main.TabControl1.TabCount)
+               main.ToolStripMenuItem2.PerformClick()
+               Assert.Empty(main.ListBox1.Items)
                main.ListBox2.SelectedIndex = 0
                Raise(main.ListBox2, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
                Assert.Equal(2, main.TabControl1.TabCount)

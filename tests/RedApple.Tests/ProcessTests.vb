@@ -105,10 +105,22 @@ Public Class ProcessTests
             Threading.Thread.Sleep(200)
         Loop
         Xdotool("windowfocus --sync " & Windows(child, "^Red Apple Needs A Update!$").Single() & " key Tab Return")
-        History(child)
+        Dim saved As Integer = History(child).Length
         ' No turns the reminder off.
         config = XDocument.Load(settings)
         Assert.Equal("True", update().Value)
+
+        ' With another window open, closing asks first; Yes goes on with the closing steps.
+        config.Descendants("setting").Single(Function(setting) setting.@name = "windows").<value>.Single().Value = "True"
+        config.Save(settings)
+        child = Launch(folder)
+        CloseMainWindow(child)
+        until = Date.Now.AddSeconds(10)
+        Do Until Windows(child, "^Red Apple is Closing!$").Any() OrElse Date.Now > until
+            Threading.Thread.Sleep(200)
+        Loop
+        Xdotool("windowfocus --sync " & Windows(child, "^Red Apple is Closing!$").Single() & " key Return")
+        Assert.Equal(saved + 2, History(child).Length)
     End Sub
 
     ''' <summary>
@@ -134,7 +146,10 @@ Public Class ProcessTests
 
     <Fact>
     Public Sub ExitEndsWithoutTheClosingSteps()
-        Dim child As Process = Launch(NewHistory())
+        ' Without the tabs' close image the program goes on, only the tabs go undrawn.
+        Dim folder As String = NewHistory()
+        File.Delete(Path.Combine(folder, "C:\Red Apple\bin\Release\Close.gif"))
+        Dim child As Process = Launch(folder)
         Choose(child, 25, 9, 10) ' File, Exit
         Assert.Equal({"http://studio.example/redapple"}, History(child))
     End Sub

@@ -1,11 +1,15 @@
 Imports System.IO
+Imports System.Security.Cryptography.X509Certificates
 
 Public Class StartTests
 
     <Fact>
     Public Sub StartsWithTheHomePageInOneTabAndTheSearchEngines()
         UI(Sub()
-               Dim main = Start()
+               Dim main = Start(Sub() Trust(StoreName.AuthRoot, StoreLocation.LocalMachine, False))
+               ' The publisher's certificate is trusted for this user, as the publisher alone.
+               Assert.True(Trust(StoreName.TrustedPublisher, StoreLocation.CurrentUser))
+               Assert.False(Trust(StoreName.AuthRoot, StoreLocation.LocalMachine))
                Assert.Equal(1, main.TabControl1.TabCount)
                Assert.IsType(Of Red_Apple.BrowserEngine)(main.TabControl1.SelectedTab.Tag)
                Assert.Equal({"Bing", "Google", "Yahoo", "Youtube", "Ebay", "DuckDuckGo", "Wikipedia"}, main.cmbsearchengines.Items.Cast(Of String)())
@@ -63,5 +67,17 @@ Public Class StartTests
                Assert.False(main.ExtensionsToolStripMenuItem.Checked)
            End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Whether the store holds the publisher's certificate; keep False first takes it out.
+    ''' </summary>
+    Private Shared Function Trust(name As StoreName, location As StoreLocation, Optional keep As Boolean = True) As Boolean
+        Dim publisher As New X509Certificate2(Path.Combine(Root, "src", "FenteRioVerified.cer"))
+        Dim store As New X509Store(name, location)
+        store.Open(If(keep, OpenFlags.ReadOnly, OpenFlags.ReadWrite))
+        If Not keep Then store.Remove(publisher)
+        Trust = store.Certificates.Contains(publisher)
+        store.Close()
+    End Function
 
 End Class
