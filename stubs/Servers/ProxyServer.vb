@@ -157,6 +157,9 @@ Public Class ProxyServer
         head.Append("Content-Type: ").Append(contentType).Append(vbCrLf)
         head.Append("Content-Length: ").Append(content.Length).Append(vbCrLf)
         head.Append("Connection: close").Append(vbCrLf)
+        ' Mono's HttpWebRequest reads this one for a request it sent through a proxy: without it, it now
+        ' and then sends its next request on this connection after it has been closed.
+        head.Append("Proxy-Connection: close").Append(vbCrLf)
         head.Append(vbCrLf)
         Dim headBytes As Byte() = Encoding.ASCII.GetBytes(head.ToString())
         stream.Write(headBytes, 0, headBytes.Length)

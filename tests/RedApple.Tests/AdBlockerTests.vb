@@ -115,7 +115,8 @@ Public Class AdBlockerTests
 
     ''' <summary>
     ''' Runs action with the downloads going through a server that sends no lengths, answers the file
-    ''' first at once and the others half a second after it, and answers missing as not found.
+    ''' first at once and the others half a second after it, and answers missing (or what it does not
+    ''' hold) as not found.
     ''' </summary>
     Private Shared Sub Downloading(first As String, missing As String, action As Action)
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
@@ -134,9 +135,10 @@ Public Class AdBlockerTests
                                                                                Loop
                                                                                If name <> first Then firstDone.WaitOne(5000) : Thread.Sleep(500)
                                                                                Dim data As String = Path.Combine(Server.DataFolder, "downloads.example/Server_Data/Red_Apple/Ad-Blocker", name)
-                                                                               Dim head As Byte() = Text.Encoding.ASCII.GetBytes(If(name = missing, "HTTP/1.1 404 Not Found", "HTTP/1.1 200 OK") & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                                                                               Dim found As Boolean = name <> missing AndAlso File.Exists(data)
+                                                                               Dim head As Byte() = Text.Encoding.ASCII.GetBytes(If(found, "HTTP/1.1 200 OK", "HTTP/1.1 404 Not Found") & vbCrLf & "Connection: close" & vbCrLf & "Proxy-Connection: close" & vbCrLf & vbCrLf)
                                                                                stream.Write(head, 0, head.Length)
-                                                                               If name <> missing Then stream.Write(File.ReadAllBytes(data), 0, CInt(New FileInfo(data).Length))
+                                                                               If found Then stream.Write(File.ReadAllBytes(data), 0, CInt(New FileInfo(data).Length))
                                                                                client.Close()
                                                                                If name = first Then firstDone.Set()
                                                                            End Using
