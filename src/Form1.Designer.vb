@@ -56,7 +56,7 @@ Partial Class Form1
         Me.NFLToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NHLToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MLBToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.NMAToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.NBAToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.WNBAToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -253,7 +253,7 @@ Partial Class Form1
         '
         'SportsToolStripMenuItem
         '
-        Me.SportsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NCAAToolStripMenuItem, Me.NFLToolStripMenuItem, Me.NHLToolStripMenuItem, Me.MLBToolStripMenuItem, Me.NMAToolStripMenuItem, Me.WNBAToolStripMenuItem})
+        Me.SportsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NCAAToolStripMenuItem, Me.NFLToolStripMenuItem, Me.NHLToolStripMenuItem, Me.MLBToolStripMenuItem, Me.NBAToolStripMenuItem, Me.WNBAToolStripMenuItem})
         Me.SportsToolStripMenuItem.Name = "SportsToolStripMenuItem"
         Me.SportsToolStripMenuItem.Text = "Sports"
         '
@@ -327,10 +327,10 @@ Partial Class Form1
         Me.MLBToolStripMenuItem.Name = "MLBToolStripMenuItem"
         Me.MLBToolStripMenuItem.Text = "MLB"
         '
-        'NMAToolStripMenuItem
+        'NBAToolStripMenuItem
         '
-        Me.NMAToolStripMenuItem.Name = "NMAToolStripMenuItem"
-        Me.NMAToolStripMenuItem.Text = "NBA"
+        Me.NBAToolStripMenuItem.Name = "NBAToolStripMenuItem"
+        Me.NBAToolStripMenuItem.Text = "NBA"
         '
         'WNBAToolStripMenuItem
         '

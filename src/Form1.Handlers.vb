@@ -175,7 +175,7 @@ Partial Public Class Form1
         Me.Select()
     End Sub
 
-    Private Sub ToolStripButton7_Click(sender As Object, e As EventArgs) Handles btnfavorites.Click
+    Private Sub btnfavorites_Click(sender As Object, e As EventArgs) Handles btnfavorites.Click
 
         If SplitContainer1.Panel1Collapsed = False Then
             SplitContainer1.Panel1Collapsed = True
@@ -185,7 +185,7 @@ Partial Public Class Form1
         Me.Select()
     End Sub
 
-    Private Sub ToolStripButton8_Click(sender As Object, e As EventArgs) Handles btnhistory.Click
+    Private Sub btnhistory_Click(sender As Object, e As EventArgs) Handles btnhistory.Click
 
         If SplitContainer2.Panel2Collapsed = False Then
             SplitContainer2.Panel2Collapsed = True
@@ -195,7 +195,7 @@ Partial Public Class Form1
         Me.Select()
     End Sub
 
-    Private Sub ToolStripButton9_Click(sender As Object, e As EventArgs) Handles btnHTMLview.Click
+    Private Sub btnHTMLview_Click(sender As Object, e As EventArgs) Handles btnHTMLview.Click
 
         Try
 
@@ -468,7 +468,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub TabConrtol1_MouseClick(sender As Object, e As MouseEventArgs) Handles TabControl1.MouseClick
+    Private Sub TabControl1_MouseClick(sender As Object, e As MouseEventArgs) Handles TabControl1.MouseClick
         Dim tc As System.Windows.Forms.TabControl
         tc = CType(sender, System.Windows.Forms.TabControl)
         Dim p As Point = e.Location
@@ -691,7 +691,7 @@ Partial Public Class Form1
         Dim currentBrowser As BrowserEngine = DirectCast(Me.TabControl1.SelectedTab.Tag, BrowserEngine)
         currentBrowser.Navigate("http://mlb.com")
     End Sub
-    Private Sub NMAToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NMAToolStripMenuItem.Click
+    Private Sub NBAToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NBAToolStripMenuItem.Click
         Dim currentBrowser As BrowserEngine = DirectCast(Me.TabControl1.SelectedTab.Tag, BrowserEngine)
         currentBrowser.Navigate("http://nba.com")
     End Sub

@@ -21,7 +21,7 @@ Partial Public Class Form1
     Friend WithEvents NFLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NHLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MLBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents NMAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NBAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WNBAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem

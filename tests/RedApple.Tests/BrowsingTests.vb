@@ -61,7 +61,7 @@ Public Class BrowsingTests
                Dim links As New Dictionary(Of ToolStripMenuItem, String) From {
                    {main.FacebookToolStripMenuItem, "https://www.facebook.com/"},
                    {main.CNNToolStripMenuItem, "http://cnn.com/"},
-                   {main.NMAToolStripMenuItem, "http://nba.com/"}}
+                   {main.NBAToolStripMenuItem, "http://nba.com/"}}
                For Each link In links
                    link.Key.PerformClick()
                    WaitForPage(main, link.Value)
