@@ -44,15 +44,15 @@ Partial Public Class Form1
         End Try
         Try
             If My.Settings.update = False Then
-                Dim previsited As DialogResult = KryptonMessageBox.Show("Red Apple needs to be updated! This is just a reminder, if you close now Red Apple will notify you when Red Apple launches again." & vbNewLine & "Would you like to update now?", "Red Apple Needs A Update!", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
+                Dim updateanswer As DialogResult = KryptonMessageBox.Show("Red Apple needs to be updated! This is just a reminder, if you close now Red Apple will notify you when Red Apple launches again." & vbNewLine & "Would you like to update now?", "Red Apple Needs A Update!", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
 
-                If previsited = Windows.Forms.DialogResult.Yes Then
+                If updateanswer = Windows.Forms.DialogResult.Yes Then
                     Process.Start("C:\Red Apple\bin\Release\Updater\Red Apple Update.exe")
                     My.Settings.update = True
                     My.Settings.Save()
                     message.Close()
                     End
-                ElseIf previsited = Windows.Forms.DialogResult.No Then
+                ElseIf updateanswer = Windows.Forms.DialogResult.No Then
                     My.Settings.update = True
                     My.Settings.Save()
                     message.Close()
@@ -78,7 +78,6 @@ Partial Public Class Form1
             Try
                 Dim regvalue As String = "9999"
                 Dim regkeyv As String = "Red Apple.exe"
-                Dim regname As String = Microsoft.Win32.Registry.CurrentUser.ToString
                 Registry.SetValue(Registry.CurrentUser.ToString() & BrowserKeyPath, regkeyv, regvalue, RegistryValueKind.DWord)
             Catch ex As Exception
                 KryptonMessageBox.Show("Sorry but we can't write to the registry!" & vbNewLine & "Red Apple needs to write to the registry to set update values." & vbNewLine & "Catch Error:" & vbNewLine & ex.Message)
@@ -102,8 +101,8 @@ Partial Public Class Form1
             Loop Until i > 1.1
             Try
                 If System.IO.File.Exists("C:\Red Apple\bin\Release\home.txt") = True Then
-                    Using ReadHistoryFile2 As New IO.StreamReader("C:\Red Apple\bin\Release\home.txt")
-                        Dim OutString2 As String = ReadHistoryFile2.ReadToEnd
+                    Using ReadHomeFile As New IO.StreamReader("C:\Red Apple\bin\Release\home.txt")
+                        Dim OutString2 As String = ReadHomeFile.ReadToEnd
                         If OutString2 = Nothing Then
                             My.Settings.homepage = "http://fenterio.wix.com/redapple#!starting-page/cnmj"
                             Options1.Show()
@@ -113,7 +112,7 @@ Partial Public Class Form1
                         Else
                             Options1.TopMost = False
                             My.Settings.homepage = OutString2
-                            ReadHistoryFile2.Close()
+                            ReadHomeFile.Close()
                         End If
                     End Using
                 Else
@@ -275,9 +274,9 @@ Partial Public Class Form1
                     End If
 
                     If System.IO.File.Exists("C:\Red Apple\bin\Release\Logs\Style.txt") = True Then
-                        Dim ReadHistoryFile3 As New IO.StreamReader("C:\Red Apple\bin\Release\Logs\Style.txt")
-                        Dim OutString3 As String = ReadHistoryFile3.ReadToEnd
-                        ReadHistoryFile3.Close()
+                        Dim ReadStyleFile As New IO.StreamReader("C:\Red Apple\bin\Release\Logs\Style.txt")
+                        Dim OutString3 As String = ReadStyleFile.ReadToEnd
+                        ReadStyleFile.Close()
                         If OutString3 = "black" Then
                             KryptonManager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Black
 

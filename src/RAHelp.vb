@@ -7,15 +7,15 @@ Public Class RAHelp
         ' The whole help text is fetched synchronously while the form loads, so the form waits
         ' until the server answers or fails.
         Try
-            Dim URL As String
+            Dim helptext As String
             Dim request As HttpWebRequest = WebRequest.Create("http://help.example/Server_Data/Red_Apple/Red_Apple_Help.txt")
             Dim response As HttpWebResponse = request.GetResponse()
             Dim read As StreamReader
             read = New StreamReader(response.GetResponseStream())
-            URL = read.ReadToEnd
+            helptext = read.ReadToEnd
             read.Close()
             response.Close()
-            TextBox1.Text = URL
+            TextBox1.Text = helptext
             Button1.Select()
         Catch ex As Exception
             ' Any failure shows this message and leaves the text box empty, including an

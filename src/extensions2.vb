@@ -120,11 +120,11 @@ Public Class extensions2
                 KryptonMessageBox.Show("User Canceled Uninstallation of Weather Extension!", "Canceled!", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End Try
         Else
-            Dim format As String
+            Dim link As String
             ' This WebBrowser is never added to the form. It only navigates to the installer URL.
-            Dim WebBrowser As New System.Windows.Forms.WebBrowser
-            format = "https://dl.dropbox.com/s/YOUR_FILE_ID/WeatherExtension.msi"
-            WebBrowser.Navigate(format)
+            Dim mybrowser As New System.Windows.Forms.WebBrowser
+            link = "https://dl.dropbox.com/s/YOUR_FILE_ID/WeatherExtension.msi"
+            mybrowser.Navigate(link)
         End If
     End Sub
 
@@ -141,10 +141,10 @@ Public Class extensions2
                 KryptonMessageBox.Show("User Canceled Uninstallation of Process Manager Extension!", "Canceled!", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End Try
         Else
-            Dim format As String
-            Dim WebBrowser As New System.Windows.Forms.WebBrowser
-            format = "https://dl.dropbox.com/s/YOUR_FILE_ID/Process%20Manager%20Setup.msi"
-            WebBrowser.Navigate(format)
+            Dim link As String
+            Dim mybrowser As New System.Windows.Forms.WebBrowser
+            link = "https://dl.dropbox.com/s/YOUR_FILE_ID/Process%20Manager%20Setup.msi"
+            mybrowser.Navigate(link)
         End If
     End Sub
 
@@ -163,10 +163,10 @@ Public Class extensions2
                 KryptonMessageBox.Show("User Canceled Uninstallation of Pic Capture Extension!", "Canceled!", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End Try
         Else
-            Dim format As String
-            Dim WebBrowser As New System.Windows.Forms.WebBrowser
-            format = "https://dl.dropbox.com/s/YOUR_FILE_ID/PicCaptureSetup.msi"
-            WebBrowser.Navigate(format)
+            Dim link As String
+            Dim mybrowser As New System.Windows.Forms.WebBrowser
+            link = "https://dl.dropbox.com/s/YOUR_FILE_ID/PicCaptureSetup.msi"
+            mybrowser.Navigate(link)
         End If
     End Sub
 
@@ -180,10 +180,10 @@ Public Class extensions2
                 KryptonMessageBox.Show("User Canceled Uninstallation of HTML Editor Extension!", "Canceled!", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End Try
         Else
-            Dim format As String
-            Dim WebBrowser As New System.Windows.Forms.WebBrowser
-            format = "https://dl.dropbox.com/s/YOUR_FILE_ID/HTML%20Editor%20Setup.msi"
-            WebBrowser.Navigate(format)
+            Dim link As String
+            Dim mybrowser As New System.Windows.Forms.WebBrowser
+            link = "https://dl.dropbox.com/s/YOUR_FILE_ID/HTML%20Editor%20Setup.msi"
+            mybrowser.Navigate(link)
         End If
     End Sub
 
@@ -197,10 +197,10 @@ Public Class extensions2
                 KryptonMessageBox.Show("User Canceled Uninstallation of Display Logic Extension!", "Canceled!", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End Try
         Else
-            Dim format As String
-            Dim WebBrowser As New System.Windows.Forms.WebBrowser
-            format = "https://dl.dropbox.com/s/YOUR_FILE_ID/Display%20Logic%20Setup.msi"
-            WebBrowser.Navigate(format)
+            Dim link As String
+            Dim mybrowser As New System.Windows.Forms.WebBrowser
+            link = "https://dl.dropbox.com/s/YOUR_FILE_ID/Display%20Logic%20Setup.msi"
+            mybrowser.Navigate(link)
         End If
     End Sub
 
@@ -217,10 +217,10 @@ Public Class extensions2
             ' The message box is modal, so the download starts only after the user dismisses the
             ' warning.
             KryptonMessageBox.Show("Please take note that this extension is very large due to the fact that it has many .dll files to run and import into the program to compile code." & vbNewLine & "Please note that it may take a while to download and install. It also will take up a lot of HD space, please read the requirments of the install.", "Simple Compiler.NET Warning!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Dim format As String
-            Dim WebBrowser As New System.Windows.Forms.WebBrowser
-            format = "https://dl.dropbox.com/s/YOUR_FILE_ID/Simple%20Compiler.NET%20Setup.msi"
-            WebBrowser.Navigate(format)
+            Dim link As String
+            Dim mybrowser As New System.Windows.Forms.WebBrowser
+            link = "https://dl.dropbox.com/s/YOUR_FILE_ID/Simple%20Compiler.NET%20Setup.msi"
+            mybrowser.Navigate(link)
         End If
     End Sub
 
