@@ -446,8 +446,6 @@ Partial Public Class Form1
     End Sub
     Private Sub TabControl1_DrawItem(sender As Object, e As DrawItemEventArgs) Handles TabControl1.DrawItem
         Try
-            Dim currentBrowser As BrowserEngine
-            currentBrowser = CType(TabControl1.SelectedTab.Tag, BrowserEngine)
             Dim CloseBMP As Image = New Bitmap("C:\Red Apple\bin\Release\Close.gif")
             Dim CloseRect As Rectangle = e.Bounds
             CloseRect = Me.TabControl1.GetTabRect(e.Index)
@@ -557,10 +555,7 @@ Partial Public Class Form1
             Dim Online_Text_File_About As String = Reader.ReadToEnd()
             Reader.Close()
             Response.Close()
-            Dim Txt_About As String = Online_Text_File_About
-
-
-            KryptonMessageBox.Show(Txt_About, "Red Apple 'About'", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            KryptonMessageBox.Show(Online_Text_File_About, "Red Apple 'About'", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         Catch ex As Exception
             KryptonMessageBox.Show("Error Loading Update File From Server", "Error % 500", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -124,7 +124,7 @@ Public Class ProcessTests
     End Sub
 
     ''' <summary>
-    ''' What a job saves in the settings is read back on the next start: the tips window's "Don't
+    ''' What the program saves in the settings is read back on the next start: the tips window's "Don't
     ''' Show again" keeps it closed.
     ''' </summary>
     <Fact>
